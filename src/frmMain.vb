@@ -57,6 +57,7 @@ Public Class frmMain
             MsgBox("Activate Wizard failed to launch check your application configurations.")
             Me.Dispose()
             Application.Exit()
+            Exit Sub
         End If
         gPolyPath = Combine(gCommandParams, "poly.dll")
         gRsIniPath = Combine(gCommandParams, "rs.ini")
@@ -78,6 +79,7 @@ Public Class frmMain
         TheProductName = getProductName()
         If TheProductName = "err" Then
             Application.Exit()
+            Exit Sub
         End If
         Page1_ProgName.Text = TheProductName
         Page2_ProgName.Text = TheProductName
@@ -168,6 +170,15 @@ Public Class frmMain
         MyManager = Nothing
 
         Me.Text = Me.Text & " (" & gCommandParams & ")"
+    End Sub
+
+    Private Sub Init_frmMain()
+        'The pages lie apart on the design surface: stack them at the top left, page 1 on show
+        For Each Page As Panel In New Panel() {Page1, Page2, Page3, Page4}
+            Page.Location = New Point(0, 0)
+            Page.Visible = Page Is Page1
+        Next
+        Me.ClientSize = New Size(Page1.Width, Button1.Bottom + 5)
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
