@@ -12,10 +12,10 @@ Module modGlobals
     ''' data, made when missing. Empty when pd.ini could not give the product's name.
     ''' </summary>
     Public Function getLICPath(ByVal productName As String) As String
-        Dim MyManager As New clsManager
         If productName = "err" Then
             Return ""
         End If
+        Dim MyManager As New clsManager
         getLICPath = Path.Combine(MyManager.GetSpecialFolder("ApplicationData"), productName)
         Directory.CreateDirectory(getLICPath)
     End Function
