@@ -3,7 +3,6 @@
 ' this one always refuses: no purchase code is found, no product is valid, every status is "X" and
 ' every other operation answers "err".
 ' Start: mono LicenseServer.exe [port]   (port 8731 by default, as in app.config and rs.ini)
-Imports System.IO
 Imports System.Net
 Imports System.Text
 

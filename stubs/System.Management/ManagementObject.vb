@@ -23,16 +23,16 @@ Namespace System.Management
             Select Case Regex.Match(queryString, "FROM\s+(\w+)", RegexOptions.IgnoreCase).Groups(1).Value.ToLowerInvariant()
                 Case "win32_diskdrive"
                     For Each Device As String In Directory.GetDirectories("/sys/block")
-                        Result.Add(New ManagementObject("Model", ReadFirstLine(Path.Combine(Device, "device/model"))))
+                        Result.Add(New ManagementObject("Model", ReadValue(Path.Combine(Device, "device/model"))))
                     Next
                 Case "win32_operatingsystem"
-                    Result.Add(New ManagementObject("SerialNumber", ReadFirstLine("/etc/machine-id")))
+                    Result.Add(New ManagementObject("SerialNumber", ReadValue("/etc/machine-id")))
                 Case "win32_processor"
                     Result.Add(New ManagementObject("ProcessorId", ProcessorSignature()))
                 Case "win32_networkadapter"
                     For Each Adapter As String In Directory.GetDirectories("/sys/class/net")
                         If Path.GetFileName(Adapter) <> "lo" Then
-                            Result.Add(New ManagementObject("MACAddress", ReadFirstLine(Path.Combine(Adapter, "address"))?.ToUpperInvariant()))
+                            Result.Add(New ManagementObject("MACAddress", ReadValue(Path.Combine(Adapter, "address"))?.ToUpperInvariant()))
                         End If
                     Next
             End Select
@@ -56,10 +56,10 @@ Namespace System.Management
             Return Regex.Match(info, "^" & name & "\s*:\s*(\d+)", RegexOptions.Multiline).Groups(1).Value
         End Function
 
-        Private Shared Function ReadFirstLine(ByVal fileName As String) As String
+        Private Shared Function ReadValue(ByVal fileName As String) As String
             If Not File.Exists(fileName) Then Return Nothing
-            Dim Line As String = File.ReadAllText(fileName).Trim()
-            Return If(Line = "", Nothing, Line)
+            Dim Value As String = File.ReadAllText(fileName).Trim()
+            Return If(Value = "", Nothing, Value)
         End Function
     End Class
 
