@@ -36,13 +36,14 @@ Public Class clsManager
         Try
             Dim s As XmlSerializer = New XmlSerializer(GetType(clsSettings))
             ' A FileStream is needed to read the XML document.
-            Dim reader As Stream = File.Open(fileName, FileMode.Open, FileAccess.Read)
-            Dim retVal As clsSettings
+            Using reader As Stream = File.Open(fileName, FileMode.Open, FileAccess.Read)
+                Dim retVal As clsSettings
 
-            ' Use the Deserialize method to restore the object's state.
-            retVal = CType(s.Deserialize(reader), clsSettings)
-            reader.Close()
-            Return retVal
+                ' Use the Deserialize method to restore the object's state.
+                retVal = CType(s.Deserialize(reader), clsSettings)
+                reader.Close()
+                Return retVal
+            End Using
         Catch ex As Exception
             Return Nothing
         End Try

@@ -49,7 +49,7 @@ Public Class frmMain
         Dim LiDate As Date
         Dim liDays As Integer
 
-        gCommandParams = Command()
+        gCommandParams = Command().Trim(""""c)
         If gCommandParams = "" Then
             gCommandParams = getLICPath(getProductName)
         End If
@@ -145,6 +145,7 @@ Public Class frmMain
             End If
         Else
             Label6.Visible = False
+            Label27.Visible = False
             Label9.Visible = True
             lblDaysLeft.Text = 0
             CurrentPage = 1
@@ -733,12 +734,14 @@ Public Class frmMain
 
                 End If
 
+            Case Else
+                Label29.Visible = False
         End Select
 
     End Sub
 
     Private Sub LinkPaste_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkPaste.LinkClicked
-        If Clipboard.GetDataObject.GetDataPresent(DataFormats.Text) Then
+        If Clipboard.GetDataObject?.GetDataPresent(DataFormats.Text) Then
             Dim ClipText As String
             ClipText = Clipboard.GetDataObject.GetData(DataFormats.Text).ToString
             ClipText = ClipText.Replace("-", "")
@@ -759,7 +762,7 @@ Public Class frmMain
     End Sub
 
     Private Sub LinkPaste2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkPaste2.LinkClicked
-        If Clipboard.GetDataObject.GetDataPresent(DataFormats.Text) Then
+        If Clipboard.GetDataObject?.GetDataPresent(DataFormats.Text) Then
             Dim ClipText As String
             ClipText = Clipboard.GetDataObject.GetData(DataFormats.Text).ToString
             ClipText = ClipText.Replace("-", "")
@@ -821,6 +824,7 @@ Public Class frmMain
             pnl2.Visible = False
         Else
             MsgBox("Activation code error please repeat the process!", MsgBoxStyle.Critical, "Activation Wizard")
+            Label29.Visible = False
             Exit Sub
         End If
     End Sub

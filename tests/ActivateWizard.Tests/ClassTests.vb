@@ -16,6 +16,8 @@ Public Class ClassTests
         Assert.Equal({"1", "2", "3", "P", "d1", "d2", "addr"}, {Loaded.S1, Loaded.S2, Loaded.S3, Loaded.ProductName, Loaded.D1, Loaded.D2, Loaded.ServerAddr})
         File.WriteAllText(FileName, "<clsLicProperty><S1>")
         Assert.Null(MyManager.Load(FileName))
+        MyManager.Save(New clsSettings With {.S2 = "again"}, FileName)
+        Assert.Equal("again", MyManager.Load(FileName).S2)
         File.Delete(FileName)
         Assert.Null(MyManager.Load(FileName))
     End Sub

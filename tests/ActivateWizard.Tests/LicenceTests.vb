@@ -31,7 +31,9 @@ Public Class LicenceTests
             Assert.Equal("Please enter a valid licenase key!", Assert.Single(Messages(Sub() Form.btnGO.PerformClick())))
             Form.Box1.Text = "AAAA" : Form.Box2.Text = "BBBB" : Form.Box3.Text = "CCCC" : Form.Box4.Text = "DDDD"
             Assert.Equal("Activation code error please repeat the process!", Assert.Single(Messages(Sub() Form.btnGO.PerformClick())))
+            Assert.False(Form.Label29.Visible)
             Assert.Empty(Messages(Sub() Form.Button7.PerformClick()))
+            Assert.False(Form.Label29.Visible)
             Assert.Equal(Saved, File.ReadAllText(PolyFile))
             Assert.True(Form.btnMakePerma.Visible)
         End Using

@@ -40,6 +40,9 @@ Public Class PhoneTests
     <Fact>
     Public Sub PasteSplitsACodeIntoFourBoxes()
         Using Form As frmMain = Open()
+            Clipboard.Clear()
+            ClickLink(Form.LinkPaste2)
+            Assert.Equal("", Form.Section1.Text)
             Clipboard.SetText("ABCD-EFGH-IJKL-MNOP")
             ClickLink(Form.LinkPaste2)
             Assert.Equal({"ABCD", "EFGH", "IJKL", "MNOP"}, {Form.Section1.Text, Form.Section2.Text, Form.Section3.Text, Form.Section4.Text})

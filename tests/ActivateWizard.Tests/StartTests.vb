@@ -24,9 +24,31 @@ Public Class StartTests
             Assert.False(Form.Page2.Visible Or Form.Page3.Visible Or Form.Page4.Visible)
             Assert.Equal("Sample Product", Form.Page1_ProgName.Text)
             Assert.Equal("Demo Days Left:", Form.Label5.Text)
+            Assert.False(Form.Label27.Visible)
             Assert.EndsWith("(" & LicFolder & ")", Form.Text)
             Assert.Equal(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Sample Product"), LicFolder)
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' Started as a product starts it, with the licence folder quoted: the window's title (xwininfo) names the folder.
+    ''' </summary>
+    <Fact>
+    Public Sub QuotedLicenceFolderIsTheFolder()
+        Dim Folder As String = Path.Combine(Path.GetTempPath(), "Licence Folder")
+        Dim Shown As Boolean
+        Dim Start As New ProcessStartInfo("mono", """" & Path.Combine(Application.StartupPath, "ActivateWizard.exe") & """ """ & Folder & """") With {.UseShellExecute = False}
+        Using Wizard As Process = Process.Start(Start)
+            For Tries As Integer = 1 To 50
+                Using Windows As Process = Process.Start(New ProcessStartInfo("xwininfo", "-root -tree") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                    Shown = Windows.StandardOutput.ReadToEnd().Contains("""Activation Wizard (" & Folder & ")""")
+                End Using
+                If Shown Then Exit For
+                Threading.Thread.Sleep(200)
+            Next
+            Wizard.Kill()
+        End Using
+        Assert.True(Shown)
     End Sub
 
     <Fact>
