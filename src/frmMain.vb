@@ -41,7 +41,7 @@ Public Class frmMain
         End Select
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim LicValid As String
         Dim MySettings As clsSettings
         Dim ExpDate As String
