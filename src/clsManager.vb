@@ -37,12 +37,8 @@ Public Class clsManager
             Dim s As XmlSerializer = New XmlSerializer(GetType(clsSettings))
             ' A FileStream is needed to read the XML document.
             Using reader As Stream = File.Open(fileName, FileMode.Open, FileAccess.Read)
-                Dim retVal As clsSettings
-
                 ' Use the Deserialize method to restore the object's state.
-                retVal = CType(s.Deserialize(reader), clsSettings)
-                reader.Close()
-                Return retVal
+                Return CType(s.Deserialize(reader), clsSettings)
             End Using
         Catch ex As Exception
             Return Nothing
